@@ -19,6 +19,7 @@ Partial Class ClipMemo
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Me.ClipText = New System.Windows.Forms.TextBox
         Me.ClipPicture = New System.Windows.Forms.PictureBox
         Me.Freeze = New System.Windows.Forms.CheckBox
@@ -27,6 +28,7 @@ Partial Class ClipMemo
         Me.PicturePositionText = New System.Windows.Forms.Label
         Me.PickColor = New System.Windows.Forms.Label
         Me.MouseLocation = New System.Windows.Forms.Label
+        Me.ClipWatch = New System.Windows.Forms.Timer(Me.components)
         CType(Me.ClipPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -109,6 +111,11 @@ Partial Class ClipMemo
         Me.MouseLocation.Text = "Color"
         Me.MouseLocation.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
+        'ClipWatch
+        '
+        Me.ClipWatch.Enabled = True
+        Me.ClipWatch.Interval = 500
+        '
         'ClipMemo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
@@ -141,4 +148,5 @@ Partial Class ClipMemo
     Friend WithEvents PicturePositionText As System.Windows.Forms.Label
     Friend WithEvents PickColor As System.Windows.Forms.Label
     Friend WithEvents MouseLocation As System.Windows.Forms.Label
+    Friend WithEvents ClipWatch As System.Windows.Forms.Timer
 End Class

@@ -15,6 +15,8 @@ Public Class ClipMemo
     Public Diff_X As Integer
     Public Diff_Y As Integer
     Public PictureDragging As Boolean = False
+    Dim ClipLastText As String = ""
+    Dim ClipLastImage() As Byte = {}
 
     Dim ST As New System.Threading.Thread(AddressOf SubThread)
     Dim STStop As Boolean = False
@@ -334,6 +336,48 @@ Public Class ClipMemo
 
         Me.ClipText.Text = Text
         Me.GetFileName.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Shows new clipboard text in ClipText, or a clipboard picture in ClipPicture, unless the
+    ''' display is frozen. Mono answers True to every Contains* call, so text is tried first and
+    ''' GetImage is checked for Nothing.
+    ''' </summary>
+    Private Sub ClipWatch_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipWatch.Tick
+        Dim ClipString As String
+        Dim ClipBitmap As Image
+        Dim ClipBytes() As Byte
+
+        If Freeze.Checked = True Then
+            Exit Sub
+        End If
+        ' What was taken last is remembered, so an edit or a GetFileName cut in ClipText stays
+        ' until something new is copied.
+        ClipString = Clipboard.GetText()
+        If ClipString <> "" Then
+            If ClipString <> ClipLastText Then
+                ClipLastText = ClipString
+                Me.ClipText.Text = ClipString
+                Me.ClipText.Visible = True
+                Me.ClipPicture.Visible = False
+                Me.GetFileName.Enabled = True
+            End If
+        Else
+            ClipBitmap = Clipboard.GetImage()
+            If ClipBitmap IsNot Nothing Then
+                ClipBytes = New ImageConverter().ConvertTo(ClipBitmap, GetType(Byte()))
+                If ClipBytes.SequenceEqual(ClipLastImage) Then
+                    Exit Sub
+                End If
+                ClipLastImage = ClipBytes
+                Me.ClipImage = ClipBitmap
+                Me.ClipPicture.Image = ClipBitmap
+                Me.Diff_X = 0
+                Me.Diff_Y = 0
+                Me.ClipPicture.Visible = True
+                Me.ClipText.Visible = False
+            End If
+        End If
     End Sub
 
 

@@ -223,6 +223,7 @@ Public Class StopWatch
                         TempTime = CLng(TempText)
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 1
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) Then
@@ -230,6 +231,7 @@ Public Class StopWatch
                         TempTime = CLng(Split(TempText, ":")(0)) * 60 + CLng(Split(TempText, ":")(1))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 2
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) And IsNumeric(Split(TempText, ":")(2)) Then
@@ -238,14 +240,16 @@ Public Class StopWatch
                         TempTime = CLng(Split(TempText, ":")(0)) * 3600 + CLng(Split(TempText, ":")(1)) * 60 + CLng(Split(TempText, ":")(2))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
-                ' Three or more colons are rejected with a message, and TempTime stays 0.
+                ' Three or more colons are rejected with a message, and the timer does not start.
                 Case Else
                     MsgBox("時間の指定が不正です。")
+                    Exit Sub
             End Select
 
-            ' A time of zero means count up from zero, and any other value counts down. After an
-            ' invalid-time message, TempTime is still 0, so the timer starts counting up anyway.
+            ' A time of zero means count up from zero, and any other value counts down. An invalid
+            ' time has already ended the handler after its message, so the timer does not start.
             If TempTime = 0 Then
                 TargetTimes(TargetNumber).CountDirection = True
             Else
@@ -274,21 +278,25 @@ Public Class StopWatch
                         TempTime = CLng(TempText)
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 1
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 60 + CLng(Split(TempText, ":")(1))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 2
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) And IsNumeric(Split(TempText, ":")(2)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 3600 + CLng(Split(TempText, ":")(1)) * 60 + CLng(Split(TempText, ":")(2))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case Else
                     MsgBox("時間の指定が不正です。")
+                    Exit Sub
             End Select
 
             If TempTime = 0 Then
@@ -316,21 +324,25 @@ Public Class StopWatch
                         TempTime = CLng(TempText)
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 1
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 60 + CLng(Split(TempText, ":")(1))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 2
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) And IsNumeric(Split(TempText, ":")(2)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 3600 + CLng(Split(TempText, ":")(1)) * 60 + CLng(Split(TempText, ":")(2))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case Else
                     MsgBox("時間の指定が不正です。")
+                    Exit Sub
             End Select
 
             If TempTime = 0 Then
@@ -358,21 +370,25 @@ Public Class StopWatch
                         TempTime = CLng(TempText)
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 1
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 60 + CLng(Split(TempText, ":")(1))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 2
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) And IsNumeric(Split(TempText, ":")(2)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 3600 + CLng(Split(TempText, ":")(1)) * 60 + CLng(Split(TempText, ":")(2))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case Else
                     MsgBox("時間の指定が不正です。")
+                    Exit Sub
             End Select
 
             If TempTime = 0 Then
@@ -400,21 +416,25 @@ Public Class StopWatch
                         TempTime = CLng(TempText)
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 1
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 60 + CLng(Split(TempText, ":")(1))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 2
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) And IsNumeric(Split(TempText, ":")(2)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 3600 + CLng(Split(TempText, ":")(1)) * 60 + CLng(Split(TempText, ":")(2))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case Else
                     MsgBox("時間の指定が不正です。")
+                    Exit Sub
             End Select
 
             If TempTime = 0 Then
@@ -442,21 +462,25 @@ Public Class StopWatch
                         TempTime = CLng(TempText)
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 1
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 60 + CLng(Split(TempText, ":")(1))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case 2
                     If IsNumeric(Split(TempText, ":")(0)) And IsNumeric(Split(TempText, ":")(1)) And IsNumeric(Split(TempText, ":")(2)) Then
                         TempTime = CLng(Split(TempText, ":")(0)) * 3600 + CLng(Split(TempText, ":")(1)) * 60 + CLng(Split(TempText, ":")(2))
                     Else
                         MsgBox("時間の指定が不正です。")
+                        Exit Sub
                     End If
                 Case Else
                     MsgBox("時間の指定が不正です。")
+                    Exit Sub
             End Select
 
             If TempTime = 0 Then
