@@ -30,7 +30,7 @@ Public Class ClipMemo
     ''' the text box has focus.
     ''' </summary>
     Private Sub ClipMemo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.Control = True And e.KeyValue = Keys.F Then
+        If e.Control = True And e.KeyCode = Keys.F Then
             If Freeze.Checked = True Then
                 Freeze.Checked = False
             Else
