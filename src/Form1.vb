@@ -47,6 +47,8 @@ Public Class Form1
                 End If
             Case "list"
                 RegistList.ShowDialog()
+                ' Its Load adds the rows again at each show, so the next list gets a new one.
+                RegistList.Dispose()
             Case "info"
                 Information.Memo.Text = "clipmemo" & vbCrLf & "stopwatch" & vbCrLf & "sysinfo" & vbCrLf & "list" & vbCrLf & "info"
                 Information.ShowDialog()

@@ -25,7 +25,8 @@ Public Class RegistList
         With tmpDataGridView
             For iRow = 0 To rowNum
                 .Rows.Add()
-                .Rows(iRow).Height = 15
+                ' Mono draws no text in a row lower than 18 with its default font.
+                .Rows(iRow).Height = 18
                 For iCol = 0 To colNum
                     If iCol = 3 Then
                         ' The option column is filled only when a line has exactly four ">"

@@ -4,26 +4,33 @@ Public Class Form1Tests
     Public Sub ListShowsEachDataLineInTheGrid()
         UI.Run(Sub()
                    Dim Lines() As String = Split(IO.File.ReadAllText("Data.dat"), vbCrLf)
-                   Dim Cells(,) As Object = Nothing
-                   UI.OnModal(Sub(Dialog)
-                                  Dim Grid As DataGridView = CType(Dialog, RegistList).RegistDataList
-                                  ReDim Cells(Lines.Length - 1, 3)
-                                  For Row As Integer = 0 To Lines.Length - 1
-                                      For Col As Integer = 0 To 3
-                                          Cells(Row, Col) = Grid.Item(Col, Row).Value
+                   Assert.Contains(Lines, Function(Line) Split(Line, ">").Length = 3)
+                   ' The second list shows the same rows as the first.
+                   For Each Time As Integer In {1, 2}
+                       Dim Cells(,) As Object = Nothing
+                       Dim RowCount As Integer
+                       UI.OnModal(Sub(Dialog)
+                                      Dim Grid As DataGridView = CType(Dialog, RegistList).RegistDataList
+                                      RowCount = Grid.Rows.Count
+                                      ReDim Cells(Lines.Length - 1, 3)
+                                      For Row As Integer = 0 To Lines.Length - 1
+                                          For Col As Integer = 0 To 3
+                                              Cells(Row, Col) = Grid.Item(Col, Row).Value
+                                          Next
                                       Next
-                                  Next
-                              End Sub)
-                   UI.Enter("list")
+                                  End Sub)
+                       UI.Enter("list")
 
-                   Assert.NotNull(Cells)
-                   For Row As Integer = 0 To Lines.Length - 1
-                       Dim Fields() As String = Split(Lines(Row), ">")
-                       For Col As Integer = 0 To 3
-                           Assert.Equal(If(Col < Fields.Length, Fields(Col), Nothing), Cells(Row, Col))
+                       Assert.NotNull(Cells)
+                       ' The last row is the grid's empty row for a new entry.
+                       Assert.Equal(Lines.Length + 1, RowCount)
+                       For Row As Integer = 0 To Lines.Length - 1
+                           Dim Fields() As String = Split(Lines(Row), ">")
+                           For Col As Integer = 0 To 3
+                               Assert.Equal(If(Col < Fields.Length, Fields(Col), Nothing), Cells(Row, Col))
+                           Next
                        Next
                    Next
-                   Assert.Contains(Lines, Function(Line) Split(Line, ">").Length = 3)
                End Sub)
     End Sub
 
@@ -77,7 +84,7 @@ Public Class Form1Tests
                    Memo.Bounds = New Rectangle(140, 150, 500, 420)
                    UI.Pump(0.3)
                    Dim Closed As Rectangle = Memo.Bounds
-                   GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Memo, {Keys.Escape})
+                   UI.Escape(Memo)
                    Assert.True(Memo.IsDisposed)
 
                    UI.Enter("clipmemo")

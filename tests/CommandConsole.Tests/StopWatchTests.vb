@@ -88,7 +88,7 @@ Public Class StopWatchTests
                    Dim Worker As Threading.Thread = GetType(StopWatch).GetField("ST", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Watch)
                    Assert.True(Worker.IsAlive)
 
-                   GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Watch, {Keys.Escape})
+                   UI.Escape(Watch)
                    Assert.True(Watch.IsDisposed)
                    UI.WaitFor(Function() Not Worker.IsAlive)
                End Sub)

@@ -59,6 +59,11 @@ Module UI
         Call Raise(target, "OnKeyDown", New KeyEventArgs(key))
     End Sub
 
+    ''' <summary>Presses Esc on a form, which clicks its CancelButton.</summary>
+    Sub Escape(ByVal target As Form)
+        GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Keys.Escape})
+    End Sub
+
     ''' <summary>Calls a control's protected On... method, which raises the event.</summary>
     Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {args})
