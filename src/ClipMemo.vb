@@ -340,8 +340,8 @@ Public Class ClipMemo
 
     ''' <summary>
     ''' Shows new clipboard text in ClipText, or a clipboard picture in ClipPicture, unless the
-    ''' display is frozen. Mono answers True to every Contains* call, so text is tried first and
-    ''' GetImage is checked for Nothing.
+    ''' display is frozen. Mono's ContainsImage answers True whatever the clipboard holds, so text
+    ''' is tried first and GetImage is checked for Nothing.
     ''' </summary>
     Private Sub ClipWatch_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipWatch.Tick
         Dim ClipString As String
