@@ -210,6 +210,7 @@ Public Class ClipMemo
             DrawSource.Width = ClipImage.Width
             DrawSource.Height = ClipImage.Height
 
+            Me.GraphInstance.Dispose()
             Me.GraphInstance = Me.ClipPicture.CreateGraphics()
             GraphInstance.DrawImage(ClipImage, Me.Diff_X, Me.Diff_Y, DrawSource, GraphicsUnit.Pixel)
 
@@ -262,15 +263,18 @@ Public Class ClipMemo
 
                 Dim ImageBuffer() As Byte
                 Dim Colors As Long
-
-                ' The offset assumes a 54-byte header and bottom-up rows of 4 bytes per pixel. For
-                ' example, a 400 by 300 image with the cursor at image point 0,0 gives 299*1600 +
-                ' 4 + 54 - 4 = 478454.
-                Colors = ((ClipImage.Height - ((e.Y - Me.Diff_Y) + 1)) * ClipImage.Width * 4) + ((e.X - Me.Diff_X) + 1) * 4 + 54 - 4
+                Dim PixelBytes As Integer
 
                 ReDim ImageBuffer(MS.Length - 1)
                 MS.Position = 0
                 MS.Read(ImageBuffer, 0, ImageBuffer.Length)
+
+                ' The pixels start at the offset in bytes 10 to 13 of the file, in bottom-up rows of
+                ' (bits per pixel in bytes 28 and 29) / 8 bytes a pixel, each row padded to a multiple
+                ' of 4 bytes. For example, a 41 by 30 24-bit image with the cursor at image point
+                ' 0,0 gives 54 + 29*124 + 0*3 = 3650.
+                PixelBytes = BitConverter.ToInt16(ImageBuffer, 28) \ 8
+                Colors = BitConverter.ToInt32(ImageBuffer, 10) + (ClipImage.Height - ((e.Y - Me.Diff_Y) + 1)) * ((ClipImage.Width * PixelBytes + 3) \ 4) * 4 + (e.X - Me.Diff_X) * PixelBytes
                 ' The pixel bytes are in B,G,R order, so they are read back to front to print
                 ' R,G,B.
                 PickColor.Text = ImageBuffer(Colors + 2) & "," & ImageBuffer(Colors + 1) & "," & ImageBuffer(Colors + 0)

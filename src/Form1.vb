@@ -41,6 +41,9 @@ Public Class Form1
                     g_Dialog2Close = 0
                     AddHandler SystemInformation.LocationChanged, AddressOf SystemInformation_LocationChanged
                     SystemInformation.Show()
+                    ' Mono's DoEvents in the overlay's loop takes the quit that closing this window
+                    ' posts, so this window closed meanwhile ends the program here.
+                    If IsDisposed Then End
                 Else
                     g_Dialog2ShowFlag = False
                     g_Dialog2Close = 1

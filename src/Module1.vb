@@ -13,8 +13,8 @@ Module Module1
         Num = Target.Length
         Do
             Num = Num - 1
-            If Num < 4 Then
-                '((4<=桁数))の場合、C:\***のはずなのでエラー(円マーク付き)
+            If Num < 3 Then
+                '3文字目(C:\ の \)より前に来た場合、C:\***のはずなのでエラー(円マーク付き)
                 Return "InvalidFilePath"
             End If
         Loop Until Mid(Target, Num, 1) = "\"

@@ -105,11 +105,10 @@ Public Class StopWatch
                 If TargetTimes(lp1).Started Then
                     Select Case TargetTimes(lp1).CountDirection 'カウントダウン
                         Case False
-                            ' The division yields a fractional second count, and assigning it to a
-                            ' Long rounds it to the nearest integer, with halves going to the even
-                            ' value. For example, CurrentTime 90 with 1500 ms elapsed gives 90 -
-                            ' 1.5 = 88.5, which stores as 88.
-                            TempTime = TargetTimes(lp1).CurrentTime - (My.Computer.Clock.TickCount - TargetTimes(lp1).StartTime) / 1000 '経過秒を持ってきてカレント時間から差し引き
+                            ' Only whole elapsed seconds are taken off, so 0 shows when the whole
+                            ' time has passed. For example, CurrentTime 90 with 1500 ms elapsed
+                            ' gives 90 - 1 = 89.
+                            TempTime = TargetTimes(lp1).CurrentTime - (My.Computer.Clock.TickCount - TargetTimes(lp1).StartTime) \ 1000 '経過秒を持ってきてカレント時間から差し引き
                             TempH = TempTime \ 3600
                             TempM = (TempTime - TempH * 3600) \ 60
                             ' For example, TempTime 3725 gives H = 1, M = 2, S = 5, which is
@@ -142,10 +141,9 @@ Public Class StopWatch
                         ' Turn is never changed from True, so this branch is the count-up case
                         ' (CountDirection = True).
                         Case Turn
-                            ' CInt rounds the elapsed seconds to the nearest integer, with halves
-                            ' going to the even value. For example, 1500 ms becomes 2 and 2500 ms
-                            ' becomes 2.
-                            TempTime = CInt((My.Computer.Clock.TickCount - TargetTimes(lp1).StartTime) / 1000) '経過秒をそのまま持ってくる
+                            ' Only whole elapsed seconds count. For example, 1500 ms becomes 1 and
+                            ' 2500 ms becomes 2.
+                            TempTime = CInt((My.Computer.Clock.TickCount - TargetTimes(lp1).StartTime) \ 1000) '経過秒をそのまま持ってくる
                             TempH = TempTime \ 3600
                             TempM = (TempTime - TempH * 3600) \ 60
                             TempS = TempTime - TempH * 3600 - TempM * 60
@@ -185,7 +183,14 @@ Public Class StopWatch
     Private Sub StopWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' SubThread reads this name into ThreadName and passes it to WriteLine.
         ST.Name = "サブスレッド１"
+        ' A background thread does not keep the program running after the main window closes.
+        ST.IsBackground = True
         ST.Start()
+    End Sub
+
+    Private Sub StopWatch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' The worker invokes into this form, so it ends with the form, however the form closes.
+        ST.Abort()
     End Sub
     ''' <summary>
     ''' This counts the colons in Target by removing one per pass. For example, "01:30:00" gives 2.

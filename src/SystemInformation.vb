@@ -26,7 +26,8 @@ Public Class SystemInformation
         Dim temp As String
         For i = 0 To (FileData.Length - 1)
             configparam = Split(FileData(i), "=")(0)
-            temp = Split(FileData(i), "=")(1)
+            ' The value is what follows the key's "=", so an empty or key-only line gives "".
+            temp = Mid(FileData(i), Len(configparam) + 2)
             If configparam = "InformationDialogPosition_X" Then
                 _pos.X = temp
             ElseIf configparam = "InformationDialogPosition_Y" Then
@@ -37,12 +38,12 @@ Public Class SystemInformation
         Me.Location = _pos
         ST_D2.Start()
         ' InfoBoard is written only here, on the UI thread. LabelText is copied to it when
-        ' TempText differs from the last pass, until Form1.g_Dialog2Close becomes nonzero.
+        ' it differs from the last pass, until Form1.g_Dialog2Close becomes nonzero.
         Do
-            If (Me.TempText <> _check) Then
+            If (Me.LabelText <> _check) Then
                 Me.InfoBoard.Text = Me.LabelText
             End If
-            _check = Me.TempText
+            _check = Me.LabelText
             Application.DoEvents()
             Thread.Sleep(1)
         Loop While (Form1.g_Dialog2Close = 0)
@@ -67,7 +68,9 @@ Public Class SystemInformation
             ' 980 ms plus the collection time gives roughly one refresh per second.
             Thread.Sleep(980)
         Loop While (Form1.g_Dialog2Close = 0)
-        Me.Close()
+        ' The form is closed on the UI thread that owns it, unless the program's end has already
+        ' destroyed it.
+        If Me.IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub GetSystemInformations()
@@ -82,6 +85,7 @@ Public Class SystemInformation
         ' Bytes to GB with two decimals: 1610612736 bytes gives 1.5[GB].
         SysInfo(1) = Math.Round((CULng(ClsInf.Properties("Size").Value) / 1024 / 1024 / 1024), 2) & "[GB]"
         SysInfo(2) = Math.Round((CULng(ClsInf.Properties("FreeSpace").Value) / 1024 / 1024 / 1024), 2) & "[GB]"
+        ClsInf.Dispose()
         usage = Math.Round(CDbl(Form1.CPU.NextValue), 1)
 
         cpuutil2 = Int(usage * 10)
@@ -111,8 +115,11 @@ Public Class SystemInformation
             Else
                 SysInfo(5) = Math.Round(mobj("FreePhysicalMemory") / 1024, 1) & "[MB]"
             End If
+            mobj.Dispose()
 
         Next
+        cols.Dispose()
+        WMIcls.Dispose()
         SysInfo(6) = Date.Today
 
         Select Case DateAndTime.Today.DayOfWeek
@@ -135,7 +142,8 @@ Public Class SystemInformation
         SysInfo(7) = TimeOfDay
         ' Milliseconds since start, rounded to seconds: 3725400 ms gives 3725, shown below as
         ' 01:02:05. Hours are not wrapped at 24.
-        SysInfo(8) = CInt(My.Computer.Clock.TickCount / 1000)
+        ' The tick count is read as unsigned, so it does not turn negative after 24.9 days.
+        SysInfo(8) = CLng((My.Computer.Clock.TickCount And &HFFFFFFFFL) / 1000)
         Dim hour As String = SysInfo(8) \ 3600
         Dim minute As String = (SysInfo(8) - hour * 3600) \ 60
         Dim second As String = (SysInfo(8) - hour * 3600 - minute * 60)

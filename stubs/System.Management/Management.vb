@@ -4,6 +4,7 @@
 Namespace System.Management
 
     Public Class ManagementObject
+        Inherits ComponentModel.Component
         Public ReadOnly Properties As New PropertyDataCollection
 
         Public Sub New()
@@ -26,6 +27,7 @@ Namespace System.Management
     End Class
 
     Public Class ManagementClass
+        Inherits ComponentModel.Component
         Private ReadOnly ClassName As String
 
         Public Sub New(ByVal path As String)
@@ -49,9 +51,14 @@ Namespace System.Management
 
     Public Class ManagementObjectCollection
         Inherits ObjectModel.ReadOnlyCollection(Of ManagementObject)
+        Implements IDisposable
 
         Public Sub New(ByVal objects As IList(Of ManagementObject))
             MyBase.New(objects)
+        End Sub
+
+        ' Nothing is held open: the objects were read in full by GetInstances.
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 

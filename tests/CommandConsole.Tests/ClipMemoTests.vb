@@ -67,6 +67,13 @@ Public Class ClipMemoTests
                    Assert.Equal("12/9", Memo.MouseLocation.Text)
                    Assert.Equal("10,20,30", Memo.PickColor.Text)
                    Assert.Equal("5 / 3", Memo.PicturePositionText.Text)
+
+                   ' A 24-bit picture has 3 bytes a pixel, and its rows are padded to 4 bytes.
+                   Dim Photo As New Bitmap(41, 30, Imaging.PixelFormat.Format24bppRgb)
+                   Photo.SetPixel(40, 0, Color.FromArgb(40, 50, 60))
+                   Memo.ClipImage = Photo
+                   UI.Raise(Memo.ClipPicture, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 45, 3, 0))
+                   Assert.Equal("40,50,60", Memo.PickColor.Text)
                    Memo.Close()
                End Sub)
     End Sub

@@ -82,13 +82,21 @@ Public Class StopWatchTests
     End Sub
 
     <Fact>
-    Public Sub EscapeClosesTheFormAndEndsItsWorker()
+    Public Sub EscapeOrTheCloseBoxClosesTheFormAndEndsItsWorker()
         UI.Run(Sub()
                    Dim Watch As StopWatch = OpenStopWatch()
                    Dim Worker As Threading.Thread = GetType(StopWatch).GetField("ST", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Watch)
                    Assert.True(Worker.IsAlive)
 
                    UI.Escape(Watch)
+                   Assert.True(Watch.IsDisposed)
+                   UI.WaitFor(Function() Not Worker.IsAlive)
+
+                   ' The close box closes the form without 閉じる.
+                   Watch = OpenStopWatch()
+                   Worker = GetType(StopWatch).GetField("ST", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Watch)
+                   Assert.True(Worker.IsBackground)
+                   Watch.Close()
                    Assert.True(Watch.IsDisposed)
                    UI.WaitFor(Function() Not Worker.IsAlive)
                End Sub)

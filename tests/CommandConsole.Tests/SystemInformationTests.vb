@@ -10,25 +10,41 @@ Public Class SystemInformationTests
         Return {CDbl(Figures(2)), CDbl(Figures(3))}
     End Function
 
+    ''' <summary>
+    ''' Types sysinfo, then sysinfo again once the overlay shows its figures, and waits until it has
+    ''' closed. Another thread's use of its handle fails meanwhile, as under Windows' debugger.
+    ''' </summary>
+    Private Shared Function ShowAndClose(ByRef Place As Point) As String
+        Dim Overlay As SystemInformation = Global.CommandConsole.My.MyProject.Forms.SystemInformation
+        Dim Shown As String = Nothing
+        Dim Where As Point
+        Dim Watch As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Watch.Tick, Sub()
+                                   If Overlay.InfoBoard.Text.Contains("Passage Time") Then
+                                       Watch.Dispose()
+                                       Shown = Overlay.InfoBoard.Text
+                                       Where = Overlay.Location
+                                       UI.Enter("sysinfo")
+                                   End If
+                               End Sub
+        Watch.Start()
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            ' This returns when the second sysinfo has ended the overlay's loop.
+            UI.Enter("sysinfo")
+            UI.WaitFor(Function() Overlay.IsDisposed)
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = False
+        End Try
+        Place = Where
+        Return Shown
+    End Function
+
     <Fact>
     Public Sub SysinfoShowsThisMachinesFiguresAndSysinfoAgainClosesIt()
         UI.Run(Sub()
-                   Dim Overlay As SystemInformation = Global.CommandConsole.My.MyProject.Forms.SystemInformation
-                   Dim Shown As String = Nothing
                    Dim Place As Point
-                   Dim Watch As New System.Windows.Forms.Timer With {.Interval = 200}
-                   AddHandler Watch.Tick, Sub()
-                                              If Overlay.InfoBoard.Text.Contains("Passage Time") Then
-                                                  Watch.Dispose()
-                                                  Shown = Overlay.InfoBoard.Text
-                                                  Place = Overlay.Location
-                                                  UI.Enter("sysinfo")
-                                              End If
-                                          End Sub
-                   Watch.Start()
-                   ' This returns when the second sysinfo has ended the overlay's loop.
-                   UI.Enter("sysinfo")
-                   UI.WaitFor(Function() Overlay.IsDisposed)
+                   Dim Shown As String = ShowAndClose(Place)
 
                    Assert.Equal(New Point(600, 40), Place)
                    Dim Lines() As String = Split(Shown, vbCrLf)
@@ -48,6 +64,21 @@ Public Class SystemInformationTests
                    Assert.Matches("^Time : \d+:\d\d:\d\d$", Lines(8))
                    Assert.Matches("^Passage Second : \d+$", Lines(9))
                    Assert.Matches("^Passage Time : \d\d+:\d\d:\d\d$", Lines(10))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AConfigEndingInALineBreakStillPlacesTheOverlay()
+        UI.Run(Sub()
+                   Dim Config As String = IO.File.ReadAllText("Config.dat")
+                   Dim Place As Point
+                   IO.File.WriteAllText("Config.dat", Config & vbCrLf)
+                   Try
+                       ShowAndClose(Place)
+                   Finally
+                       IO.File.WriteAllText("Config.dat", Config)
+                   End Try
+                   Assert.Equal(New Point(600, 40), Place)
                End Sub)
     End Sub
 
