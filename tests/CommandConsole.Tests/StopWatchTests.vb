@@ -84,21 +84,18 @@ Public Class StopWatchTests
     <Fact>
     Public Sub EscapeOrTheCloseBoxClosesTheFormAndEndsItsWorker()
         UI.Run(Sub()
-                   Dim Watch As StopWatch = OpenStopWatch()
-                   Dim Worker As Threading.Thread = GetType(StopWatch).GetField("ST", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Watch)
-                   Assert.True(Worker.IsAlive)
+                   ' Esc runs 閉じる; the close box closes the form without it.
+                   For Each CloseIt As Action(Of StopWatch) In {Sub(Watch) UI.Escape(Watch), Sub(Watch) Watch.Close()}
+                       Dim Watch As StopWatch = OpenStopWatch()
+                       Dim Worker As Threading.Thread = GetType(StopWatch).GetField("ST", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Watch)
+                       Assert.True(Worker.IsAlive)
+                       ' Nor does it keep the program running once the main window has closed.
+                       Assert.True(Worker.IsBackground)
 
-                   UI.Escape(Watch)
-                   Assert.True(Watch.IsDisposed)
-                   UI.WaitFor(Function() Not Worker.IsAlive)
-
-                   ' The close box closes the form without 閉じる.
-                   Watch = OpenStopWatch()
-                   Worker = GetType(StopWatch).GetField("ST", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Watch)
-                   Assert.True(Worker.IsBackground)
-                   Watch.Close()
-                   Assert.True(Watch.IsDisposed)
-                   UI.WaitFor(Function() Not Worker.IsAlive)
+                       CloseIt(Watch)
+                       Assert.True(Watch.IsDisposed)
+                       UI.WaitFor(Function() Not Worker.IsAlive)
+                   Next
                End Sub)
     End Sub
 
