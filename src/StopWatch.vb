@@ -79,7 +79,6 @@ Public Class StopWatch
     ''' </summary>
     Public Sub SubThread()
 
-        Dim Turn As Boolean = True
         Dim lp1 As Integer
         Dim TempTime As Long
         Dim TempH As Long
@@ -138,9 +137,7 @@ Public Class StopWatch
                                 TargetTimes(lp1).Started = False
                                 Me.Invoke(NameChangeDelegate, "ｽﾀｰﾄ", lp1)
                             End If
-                        ' Turn is never changed from True, so this branch is the count-up case
-                        ' (CountDirection = True).
-                        Case Turn
+                        Case True
                             ' Only whole elapsed seconds count. For example, 1500 ms becomes 1 and
                             ' 2500 ms becomes 2.
                             TempTime = CInt((My.Computer.Clock.TickCount - TargetTimes(lp1).StartTime) \ 1000) '経過秒をそのまま持ってくる
@@ -193,19 +190,20 @@ Public Class StopWatch
         ST.Abort()
     End Sub
     ''' <summary>
-    ''' This counts the colons in Target by removing one per pass. For example, "01:30:00" gives 2.
-    ''' The caller uses the count to choose between the seconds, m:s and h:m:s formats.
+    ''' This counts the one-character SearchTarget in Target by removing one per pass. For example,
+    ''' "01:30:00" and ":" give 2. The caller uses the colon count to choose between the seconds,
+    ''' m:s and h:m:s formats.
     ''' </summary>
     Private Function StringCount(ByVal Target As String, ByVal SearchTarget As String) As Integer
         Dim lp1 As Integer = 0
         Dim TempStr As String
         Dim TempInstr As Integer
         TempStr = Target
-        TempInstr = InStr(TempStr, ":")
+        TempInstr = InStr(TempStr, SearchTarget)
         Do While TempInstr
-            ' This removes the colon just found, so InStr finds the next one.
+            ' This removes the character just found, so InStr finds the next one.
             TempStr = Mid(TempStr, 1, TempInstr - 1) & Mid(TempStr, TempInstr + 1, TempStr.Length - TempInstr + 1)
-            TempInstr = InStr(TempStr, ":")
+            TempInstr = InStr(TempStr, SearchTarget)
             lp1 = lp1 + 1
         Loop
         Return lp1
