@@ -5,8 +5,8 @@ Public Class Information
     End Sub
 
     Private Sub Memo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Memo.KeyDown
-        ' 27 is Escape; pressing it in the text box closes the dialog.
-        If e.KeyValue = 27 Then
+        ' Escape in the text box closes the dialog.
+        If e.KeyValue = Keys.Escape Then
             Me.Close()
         End If
 

@@ -11,7 +11,6 @@ Public Class RegistList
         Dim iCol As Integer
         Dim rowNum As Integer
         Dim colNum As Integer
-        Dim tmpDataGridView As DataGridView = New DataGridView
 
         tmpRegistData = System.IO.File.ReadAllText(Form1.g_DataFile)
         ' rowNum is the last line index, not the count: "a>b>c" CRLF "d>e>f" splits into 2 lines,
@@ -21,8 +20,7 @@ Public Class RegistList
         ' Indexed as (column, row) to match Item(iCol, iRow).
         ReDim tmpDatas(colNum, rowNum)
 
-        tmpDataGridView = Me.RegistDataList
-        With tmpDataGridView
+        With Me.RegistDataList
             For iRow = 0 To rowNum
                 .Rows.Add()
                 ' Mono draws no text in a row lower than 18 with its default font.
