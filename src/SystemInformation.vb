@@ -75,9 +75,8 @@ Public Class SystemInformation
 
     Private Sub GetSystemInformations()
         Dim osInfo As System.OperatingSystem = System.Environment.OSVersion
-        Dim _memotip As String = ""
+        Dim _freeMemory As String = ""
         Dim usage As Double
-        Dim cpuutil2 As Double = 0.0
         Dim cpuutil As Integer = 0
 
         SysInfo(0) = osInfo.VersionString
@@ -88,8 +87,7 @@ Public Class SystemInformation
         ClsInf.Dispose()
         usage = Math.Round(CDbl(Form1.CPU.NextValue), 1)
 
-        cpuutil2 = Int(usage * 10)
-        cpuutil = CInt(cpuutil2)
+        cpuutil = Int(usage * 10)
 
         ' A whole value prints without decimals, so ".0" is added: 12.0 would otherwise show as
         ' "12".
@@ -104,14 +102,14 @@ Public Class SystemInformation
         'カウント値を取得する
         Dim WMIcls As New ManagementClass("Win32_OperatingSystem")
         Dim cols As ManagementObjectCollection = WMIcls.GetInstances
-        Dim mobj As ManagementObject = New ManagementObject()
+        Dim mobj As ManagementObject
         For Each mobj In cols
             SysInfo(4) = Math.Round(mobj("TotalVisibleMemorySize") / 1024, 1) & "[MB]"
-            _memotip = Math.Round(mobj("FreePhysicalMemory") / 1024, 1)
+            _freeMemory = Math.Round(mobj("FreePhysicalMemory") / 1024, 1)
             ' Same padding as the CPU value: 2048.0 MB would print as "2048", so it becomes
             ' "2048.0[MB]".
-            If Math.Round(mobj("FreePhysicalMemory") / 1024, 0) = _memotip Then
-                SysInfo(5) = _memotip & ".0[MB]"
+            If Math.Round(mobj("FreePhysicalMemory") / 1024, 0) = _freeMemory Then
+                SysInfo(5) = _freeMemory & ".0[MB]"
             Else
                 SysInfo(5) = Math.Round(mobj("FreePhysicalMemory") / 1024, 1) & "[MB]"
             End If
